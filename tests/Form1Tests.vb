@@ -51,4 +51,12 @@ Public Class Form1Tests
         Assert.Equal("关闭", caption)
         Assert.True(form.Visible)
     End Sub
+
+    <Fact>
+    Public Sub LoadSetsIconFromResources()
+        Dim form As New Global.Application.Form1()
+        Dim defaultIcon = form.Icon
+        form.Show()
+        Assert.NotSame(defaultIcon, form.Icon)
+    End Sub
 End Class

@@ -41,7 +41,7 @@ Public Class Form1
     ''' </summary>
     Private Sub DrawRedBox(Textbox As TextBox)
         Dim graph As Graphics = CreateGraphics()
-        Dim penRed As New Pen(New SolidBrush(Color.Red), 3)
+        Dim penRed As New Pen(Color.Red, 3)
         ' The frame starts 3 px outside the box. For example, TextBox1 at (12,16) sized 565x132
         ' gives (9,13) sized 570x137.
         graph.DrawRectangle(penRed, New Rectangle(Textbox.Location.X - 3, Textbox.Location.Y - 3, Textbox.Width + 5, Textbox.Height + 5))
